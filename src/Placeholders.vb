@@ -1,0 +1,22 @@
+''' <summary>
+''' Stores the query passed to its constructor in _query; no shown member reads it back.
+''' </summary>
+Class ManagementObjectSearcher
+    Private _query as SelectQuery
+
+    Public Sub New(query As SelectQuery)
+        _query = query
+    End Sub
+End Class
+
+Class ManagementObject
+
+End Class
+
+Class SelectQuery
+    Private _p1 As String
+
+    Public Sub New(p1 As String)
+        _p1 = p1
+    End Sub
+End Class
