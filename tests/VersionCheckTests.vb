@@ -16,12 +16,15 @@ Public Class VersionCheckTests
         Assert.Empty(Messages)
     End Sub
 
-    <Fact>
-    Public Sub MismatchShowsFailDisablesUpdateAndShowsTheMessageBoxText()
-        WriteIni("R2.10")
+    ''' <summary>A mismatch, and an INI without [Version], which leaves no target major to match.</summary>
+    <Theory>
+    <InlineData("R2.10", "fail text")>
+    <InlineData(Nothing, "Please describe [Version] section.")>
+    Public Sub MismatchShowsItsStatusDisablesUpdateAndShowsTheMessageBoxText(iniVersion As String, status As String)
+        WriteIni(iniVersion)
         SetBiosVersion("R1.20")
         RunForm1(Sub(form)
-                     Assert.Equal("fail text", form.Label7.Text)
+                     Assert.Equal(status, form.Label7.Text)
                      Assert.Equal(Drawing.Color.DarkRed, form.Label7.ForeColor)
                      Assert.False(form.Button1.Enabled)
                  End Sub)
@@ -36,17 +39,6 @@ Public Class VersionCheckTests
                      Assert.False(form.Button1.Enabled)
                  End Sub)
         Assert.Equal({"INI-file 'BIOSUpdate.ini' missing!", "No BIOS Update allowed because Major Version does not match."}, Messages)
-    End Sub
-
-    <Fact>
-    Public Sub IniWithoutVersionAsksForTheSection()
-        WriteIni(Nothing)
-        SetBiosVersion("R2.00")
-        RunForm1(Sub(form)
-                     Assert.Equal("Please describe [Version] section.", form.Label7.Text)
-                     Assert.False(form.Button1.Enabled)
-                 End Sub)
-        Assert.Equal({"box text"}, Messages)
     End Sub
 
     <Fact>
