@@ -148,11 +148,11 @@ Public Class Form1
             Dim objRead As Microsoft.Win32.RegistryKey      ' read  logical info from Registry
             objRead = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(strRegKeyPath, False)
             strReadCurrentVersion = objRead.GetValue("BIOSVersion").ToString
+            objRead.Close()
             Label3.Text = strReadCurrentVersion
 
             ' Uses the same single-character extraction as for the INI version. If the registry
-            ' value has no dot past position 0, neither branch below runs, so Label7 keeps its
-            ' designer text and Button1 keeps its current state.
+            ' value has no dot past position 0, Label5 stays empty and the check below fails.
             idx = strReadCurrentVersion.IndexOf(".")      ' find decimal point
             If idx > 0 Then
                 idx = idx - 1
@@ -160,19 +160,19 @@ Public Class Form1
                 iLen = strTwoDigit.Length               ' Get length of header
                 strTwoDigit = strTwoDigit.Remove(1, iLen - 1)   ' Remove blank rest of sentence
                 Label5.Text = (strTwoDigit.ToString)
-                ' Compares the two hidden labels as strings. For example, installed "1.20" against
-                ' target "2.10" gives "1" versus "2", so Button1 is disabled and the [MessageBox]
-                ' text is shown.
-                If Label5.Text <> Label6.Text Then      ' Major Version check current vs. new
-                    Label7.Text = strMsgFAIL.ToString
-                    Label7.ForeColor = Color.DarkRed
-                    Button1.Enabled = False
-                    MsgBox(strMsgBox.ToString, MsgBoxStyle.Information)
-                Else
-                    Label7.Text = strMsgOK.ToString
-                    Label7.ForeColor = Color.DarkGreen
-                    Button1.Enabled = True
-                End If
+            End If
+            ' Compares the two hidden labels as strings. For example, installed "1.20" against
+            ' target "2.10" gives "1" versus "2", so Button1 is disabled and the [MessageBox]
+            ' text is shown. An empty installed major never matches.
+            If Label5.Text = "" Or Label5.Text <> Label6.Text Then      ' Major Version check current vs. new
+                Label7.Text = strMsgFAIL.ToString
+                Label7.ForeColor = Color.DarkRed
+                Button1.Enabled = False
+                MsgBox(strMsgBox.ToString, MsgBoxStyle.Information)
+            Else
+                Label7.Text = strMsgOK.ToString
+                Label7.ForeColor = Color.DarkGreen
+                Button1.Enabled = True
             End If
 
         Catch                                           ' Article KB991995

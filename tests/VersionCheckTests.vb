@@ -16,13 +16,14 @@ Public Class VersionCheckTests
         Assert.Empty(Messages)
     End Sub
 
-    ''' <summary>A mismatch, and an INI without [Version], which leaves no target major to match.</summary>
+    ''' <summary>A mismatch, and an INI without [Version] or an installed version without a dot, which leave no major to match.</summary>
     <Theory>
-    <InlineData("R2.10", "fail text")>
-    <InlineData(Nothing, "Please describe [Version] section.")>
-    Public Sub MismatchShowsItsStatusDisablesUpdateAndShowsTheMessageBoxText(iniVersion As String, status As String)
+    <InlineData("R2.10", "R1.20", "fail text")>
+    <InlineData(Nothing, "R1.20", "Please describe [Version] section.")>
+    <InlineData("R2.10", "R210", "fail text")>
+    Public Sub MismatchShowsItsStatusDisablesUpdateAndShowsTheMessageBoxText(iniVersion As String, installedVersion As String, status As String)
         WriteIni(iniVersion)
-        SetBiosVersion("R1.20")
+        SetBiosVersion(installedVersion)
         RunForm1(Sub(form)
                      Assert.Equal(status, form.Label7.Text)
                      Assert.Equal(Drawing.Color.DarkRed, form.Label7.ForeColor)
