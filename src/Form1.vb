@@ -56,9 +56,9 @@ Public Class Form1
                 ' When no vbCrLf follows, because the value is on the last line, the whole rest of
                 ' the file is kept.
                 If idx >= 0 Then
-                    strGetTitle = strGetTitle.Substring(0).Remove(idx, iInfoTitleTotalLen)  ' Remove blank after sentence
+                    strGetTitle = strGetTitle.Remove(idx, iInfoTitleTotalLen)  ' Remove blank after sentence
                 End If
-                Me.Text = (strGetTitle.ToString)                     ' display title
+                Me.Text = strGetTitle                                ' display title
             End If
 
             idx = strBuffer.IndexOf("[MessageOK]")                   ' Find [MessageOK] section
@@ -70,7 +70,7 @@ Public Class Form1
                 iInfoMsgOKLen = strMsgOK.Length                      ' Get length of rest
                 iInfoMsgOKTotalLen = iInfoMsgOKLen - idx             ' Get end of sentence
                 If idx >= 0 Then
-                    strMsgOK = strMsgOK.Substring(0).Remove(idx, iInfoMsgOKTotalLen)  ' Remove blank after sentence
+                    strMsgOK = strMsgOK.Remove(idx, iInfoMsgOKTotalLen)  ' Remove blank after sentence
                 End If
             End If
 
@@ -83,7 +83,7 @@ Public Class Form1
                 iInfoMsgFAILLen = strMsgFAIL.Length                  ' Get length of rest
                 iInfoMsgFAILTotalLen = iInfoMsgFAILLen - idx         ' Get end of sentence
                 If idx >= 0 Then
-                    strMsgFAIL = strMsgFAIL.Substring(0).Remove(idx, iInfoMsgFAILTotalLen)  ' Remove blank after sentence
+                    strMsgFAIL = strMsgFAIL.Remove(idx, iInfoMsgFAILTotalLen)  ' Remove blank after sentence
                 End If
             End If
 
@@ -96,7 +96,7 @@ Public Class Form1
                 iInfoMsgBoxLen = strMsgBox.Length                    ' Get length of rest
                 iInfoMsgBoxTotalLen = iInfoMsgBoxLen - idx           ' Get end of sentence
                 If idx >= 0 Then
-                    strMsgBox = strMsgBox.Substring(0).Remove(idx, iInfoMsgBoxTotalLen)  ' Remove blank after sentence
+                    strMsgBox = strMsgBox.Remove(idx, iInfoMsgBoxTotalLen)  ' Remove blank after sentence
                 End If
             End If
 
@@ -109,7 +109,7 @@ Public Class Form1
                 iInfoVersionLen = strVersion.Length                  ' Get length of rest
                 iInfoVersionTotalLen = iInfoVersionLen - idx         ' Get end of sentence
                 If idx >= 0 Then
-                    strVersion = strVersion.Substring(0).Remove(idx, iInfoVersionTotalLen)  ' Remove blank after sentence
+                    strVersion = strVersion.Remove(idx, iInfoVersionTotalLen)  ' Remove blank after sentence
                 End If
             Else
                 ' Overwrites any [MessageFAIL] text read above, which is why that section is
@@ -117,7 +117,7 @@ Public Class Form1
                 strMsgFAIL = "Please describe [Version] section."
             End If
 
-            Label4.Text = (strVersion.ToString)                         ' display version
+            Label4.Text = strVersion                                    ' display version
 
             ' Takes the one character just before the first dot as the major version. For example,
             ' "R2.10" has its dot at 2, so idx becomes 1, Substring gives "2.10", and Remove keeps
@@ -130,7 +130,7 @@ Public Class Form1
                 strTwoDigit = strVersion.Substring(idx)
                 iLen = strTwoDigit.Length               ' Get length of header
                 strTwoDigit = strTwoDigit.Remove(1, iLen - 1)   ' Remove blank rest of sentence
-                Label6.Text = (strTwoDigit.ToString)            ' display minimum Major version
+                Label6.Text = strTwoDigit                       ' display minimum Major version
             End If
         Else
             ' Without the INI file Label6 stays empty, so the mismatch branch runs and shows the
@@ -159,18 +159,18 @@ Public Class Form1
                 strTwoDigit = strReadCurrentVersion.Substring(idx)
                 iLen = strTwoDigit.Length               ' Get length of header
                 strTwoDigit = strTwoDigit.Remove(1, iLen - 1)   ' Remove blank rest of sentence
-                Label5.Text = (strTwoDigit.ToString)
+                Label5.Text = strTwoDigit
             End If
             ' Compares the two hidden labels as strings. For example, installed "1.20" against
             ' target "2.10" gives "1" versus "2", so Button1 is disabled and the [MessageBox]
             ' text is shown. An empty installed major never matches.
             If Label5.Text = "" Or Label5.Text <> Label6.Text Then      ' Major Version check current vs. new
-                Label7.Text = strMsgFAIL.ToString
+                Label7.Text = strMsgFAIL
                 Label7.ForeColor = Color.DarkRed
                 Button1.Enabled = False
-                MsgBox(strMsgBox.ToString, MsgBoxStyle.Information)
+                MsgBox(strMsgBox, MsgBoxStyle.Information)
             Else
-                Label7.Text = strMsgOK.ToString
+                Label7.Text = strMsgOK
                 Label7.ForeColor = Color.DarkGreen
                 Button1.Enabled = True
             End If
