@@ -19,8 +19,6 @@ Public Class Form1
 
         Dim idx As Integer
 
-        Dim iLen As Integer
-
         ' Each default survives when its INI section is absent, so the form always has text to
         ' show.
         Dim strGetTitle As String = "Pelvitia BIOS Update Tool"
@@ -49,14 +47,11 @@ Public Class Form1
                 idx = idx + 9                                        ' Get length of header
                 strGetTitle = strBuffer.Substring(idx)               ' Cut out first part
                 idx = strGetTitle.IndexOf(vbCrLf)                    ' Find vbCrLf
-                Dim iInfoTitleLen As Integer, iInfoTitleTotalLen As Integer
-                iInfoTitleLen = strGetTitle.Length                   ' Get length of rest
-                iInfoTitleTotalLen = iInfoTitleLen - idx             ' Get end of sentence
                 ' Keeps only the first line by removing everything from the first vbCrLf onward.
                 ' When no vbCrLf follows, because the value is on the last line, the whole rest of
                 ' the file is kept.
                 If idx >= 0 Then
-                    strGetTitle = strGetTitle.Remove(idx, iInfoTitleTotalLen)  ' Remove blank after sentence
+                    strGetTitle = strGetTitle.Remove(idx, strGetTitle.Length - idx)  ' Remove blank after sentence
                 End If
                 Me.Text = strGetTitle                                ' display title
             End If
@@ -66,11 +61,8 @@ Public Class Form1
                 idx = idx + 13                                       ' Get length of header
                 strMsgOK = strBuffer.Substring(idx)                  ' Cut out first part
                 idx = strMsgOK.IndexOf(vbCrLf)                       ' Find vbCrLf
-                Dim iInfoMsgOKLen As Integer, iInfoMsgOKTotalLen As Integer
-                iInfoMsgOKLen = strMsgOK.Length                      ' Get length of rest
-                iInfoMsgOKTotalLen = iInfoMsgOKLen - idx             ' Get end of sentence
                 If idx >= 0 Then
-                    strMsgOK = strMsgOK.Remove(idx, iInfoMsgOKTotalLen)  ' Remove blank after sentence
+                    strMsgOK = strMsgOK.Remove(idx, strMsgOK.Length - idx)  ' Remove blank after sentence
                 End If
             End If
 
@@ -79,11 +71,8 @@ Public Class Form1
                 idx = idx + 15                                       ' Get length of header
                 strMsgFAIL = strBuffer.Substring(idx)                ' Cut out first part
                 idx = strMsgFAIL.IndexOf(vbCrLf)                     ' Find vbCrLf
-                Dim iInfoMsgFAILLen As Integer, iInfoMsgFAILTotalLen As Integer
-                iInfoMsgFAILLen = strMsgFAIL.Length                  ' Get length of rest
-                iInfoMsgFAILTotalLen = iInfoMsgFAILLen - idx         ' Get end of sentence
                 If idx >= 0 Then
-                    strMsgFAIL = strMsgFAIL.Remove(idx, iInfoMsgFAILTotalLen)  ' Remove blank after sentence
+                    strMsgFAIL = strMsgFAIL.Remove(idx, strMsgFAIL.Length - idx)  ' Remove blank after sentence
                 End If
             End If
 
@@ -92,11 +81,8 @@ Public Class Form1
                 idx = idx + 14                                       ' Get length of header
                 strMsgBox = strBuffer.Substring(idx)                 ' Cut out first part
                 idx = strMsgBox.IndexOf(vbCrLf)                      ' Find vbCrLf
-                Dim iInfoMsgBoxLen As Integer, iInfoMsgBoxTotalLen As Integer
-                iInfoMsgBoxLen = strMsgBox.Length                    ' Get length of rest
-                iInfoMsgBoxTotalLen = iInfoMsgBoxLen - idx           ' Get end of sentence
                 If idx >= 0 Then
-                    strMsgBox = strMsgBox.Remove(idx, iInfoMsgBoxTotalLen)  ' Remove blank after sentence
+                    strMsgBox = strMsgBox.Remove(idx, strMsgBox.Length - idx)  ' Remove blank after sentence
                 End If
             End If
 
@@ -105,11 +91,8 @@ Public Class Form1
                 idx = idx + 11                                       ' Get length of header
                 strVersion = strBuffer.Substring(idx)                ' Cut out first part
                 idx = strVersion.IndexOf(vbCrLf)                     ' Find vbCrLf
-                Dim iInfoVersionLen As Integer, iInfoVersionTotalLen As Integer
-                iInfoVersionLen = strVersion.Length                  ' Get length of rest
-                iInfoVersionTotalLen = iInfoVersionLen - idx         ' Get end of sentence
                 If idx >= 0 Then
-                    strVersion = strVersion.Remove(idx, iInfoVersionTotalLen)  ' Remove blank after sentence
+                    strVersion = strVersion.Remove(idx, strVersion.Length - idx)  ' Remove blank after sentence
                 End If
             Else
                 ' Overwrites any [MessageFAIL] text read above, which is why that section is
@@ -128,8 +111,7 @@ Public Class Form1
             If idx > 0 Then
                 idx = idx - 1
                 strTwoDigit = strVersion.Substring(idx)
-                iLen = strTwoDigit.Length               ' Get length of header
-                strTwoDigit = strTwoDigit.Remove(1, iLen - 1)   ' Remove blank rest of sentence
+                strTwoDigit = strTwoDigit.Remove(1, strTwoDigit.Length - 1)   ' Remove blank rest of sentence
                 Label6.Text = strTwoDigit                       ' display minimum Major version
             End If
         Else
@@ -157,8 +139,7 @@ Public Class Form1
             If idx > 0 Then
                 idx = idx - 1
                 strTwoDigit = strReadCurrentVersion.Substring(idx)
-                iLen = strTwoDigit.Length               ' Get length of header
-                strTwoDigit = strTwoDigit.Remove(1, iLen - 1)   ' Remove blank rest of sentence
+                strTwoDigit = strTwoDigit.Remove(1, strTwoDigit.Length - 1)   ' Remove blank rest of sentence
                 Label5.Text = strTwoDigit
             End If
             ' Compares the two hidden labels as strings. For example, installed "1.20" against
