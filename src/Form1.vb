@@ -31,7 +31,7 @@ Public Class Form1
         ' This default contains no dot, so a missing [Version] section yields no target major and
         ' the comparison below fails.
         Dim strVersion As String = "No [Version] section found in INI-file!"
-        Dim strTwoDigit As String
+        Dim strMajorVersion As String
         Dim strRegKeyPath As String
 
         '
@@ -110,9 +110,9 @@ Public Class Form1
             ' value never equals the one-character installed major.
             If idx > 0 Then
                 idx = idx - 1
-                strTwoDigit = strVersion.Substring(idx)
-                strTwoDigit = strTwoDigit.Remove(1, strTwoDigit.Length - 1)   ' Remove blank rest of sentence
-                Label6.Text = strTwoDigit                       ' display minimum Major version
+                strMajorVersion = strVersion.Substring(idx)
+                strMajorVersion = strMajorVersion.Remove(1, strMajorVersion.Length - 1)   ' Remove blank rest of sentence
+                Label6.Text = strMajorVersion                   ' display minimum Major version
             End If
         Else
             ' Without the INI file Label6 stays empty, so the mismatch branch runs and shows the
@@ -138,9 +138,9 @@ Public Class Form1
             idx = strReadCurrentVersion.IndexOf(".")      ' find decimal point
             If idx > 0 Then
                 idx = idx - 1
-                strTwoDigit = strReadCurrentVersion.Substring(idx)
-                strTwoDigit = strTwoDigit.Remove(1, strTwoDigit.Length - 1)   ' Remove blank rest of sentence
-                Label5.Text = strTwoDigit
+                strMajorVersion = strReadCurrentVersion.Substring(idx)
+                strMajorVersion = strMajorVersion.Remove(1, strMajorVersion.Length - 1)   ' Remove blank rest of sentence
+                Label5.Text = strMajorVersion
             End If
             ' Compares the two hidden labels as strings. For example, installed "1.20" against
             ' target "2.10" gives "1" versus "2", so Button1 is disabled and the [MessageBox]

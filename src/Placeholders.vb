@@ -14,9 +14,9 @@ Class ManagementObject
 End Class
 
 Class SelectQuery
-    Private _p1 As String
+    Private _queryText As String
 
-    Public Sub New(p1 As String)
-        _p1 = p1
+    Public Sub New(queryText As String)
+        _queryText = queryText
     End Sub
 End Class
