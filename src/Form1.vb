@@ -51,7 +51,7 @@ Public Class Form1
                 ' When no vbCrLf follows, because the value is on the last line, the whole rest of
                 ' the file is kept.
                 If idx >= 0 Then
-                    strGetTitle = strGetTitle.Remove(idx, strGetTitle.Length - idx)  ' Remove blank after sentence
+                    strGetTitle = strGetTitle.Remove(idx)  ' Remove blank after sentence
                 End If
                 Me.Text = strGetTitle                                ' display title
             End If
@@ -62,7 +62,7 @@ Public Class Form1
                 strMsgOK = strBuffer.Substring(idx)                  ' Cut out first part
                 idx = strMsgOK.IndexOf(vbCrLf)                       ' Find vbCrLf
                 If idx >= 0 Then
-                    strMsgOK = strMsgOK.Remove(idx, strMsgOK.Length - idx)  ' Remove blank after sentence
+                    strMsgOK = strMsgOK.Remove(idx)  ' Remove blank after sentence
                 End If
             End If
 
@@ -72,7 +72,7 @@ Public Class Form1
                 strMsgFAIL = strBuffer.Substring(idx)                ' Cut out first part
                 idx = strMsgFAIL.IndexOf(vbCrLf)                     ' Find vbCrLf
                 If idx >= 0 Then
-                    strMsgFAIL = strMsgFAIL.Remove(idx, strMsgFAIL.Length - idx)  ' Remove blank after sentence
+                    strMsgFAIL = strMsgFAIL.Remove(idx)  ' Remove blank after sentence
                 End If
             End If
 
@@ -82,7 +82,7 @@ Public Class Form1
                 strMsgBox = strBuffer.Substring(idx)                 ' Cut out first part
                 idx = strMsgBox.IndexOf(vbCrLf)                      ' Find vbCrLf
                 If idx >= 0 Then
-                    strMsgBox = strMsgBox.Remove(idx, strMsgBox.Length - idx)  ' Remove blank after sentence
+                    strMsgBox = strMsgBox.Remove(idx)  ' Remove blank after sentence
                 End If
             End If
 
@@ -92,7 +92,7 @@ Public Class Form1
                 strVersion = strBuffer.Substring(idx)                ' Cut out first part
                 idx = strVersion.IndexOf(vbCrLf)                     ' Find vbCrLf
                 If idx >= 0 Then
-                    strVersion = strVersion.Remove(idx, strVersion.Length - idx)  ' Remove blank after sentence
+                    strVersion = strVersion.Remove(idx)  ' Remove blank after sentence
                 End If
             Else
                 ' Overwrites any [MessageFAIL] text read above, which is why that section is
@@ -111,7 +111,7 @@ Public Class Form1
             If idx > 0 Then
                 idx = idx - 1
                 strMajorVersion = strVersion.Substring(idx)
-                strMajorVersion = strMajorVersion.Remove(1, strMajorVersion.Length - 1)   ' Remove blank rest of sentence
+                strMajorVersion = strMajorVersion.Remove(1)   ' Remove blank rest of sentence
                 Label6.Text = strMajorVersion                   ' display minimum Major version
             End If
         Else
@@ -139,7 +139,7 @@ Public Class Form1
             If idx > 0 Then
                 idx = idx - 1
                 strMajorVersion = strReadCurrentVersion.Substring(idx)
-                strMajorVersion = strMajorVersion.Remove(1, strMajorVersion.Length - 1)   ' Remove blank rest of sentence
+                strMajorVersion = strMajorVersion.Remove(1)   ' Remove blank rest of sentence
                 Label5.Text = strMajorVersion
             End If
             ' Compares the two hidden labels as strings. For example, installed "1.20" against
